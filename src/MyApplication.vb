@@ -39,16 +39,16 @@ Partial Friend Class MyApplication
                 If UCase(CommandLine) = "LOGERRORS" Then frmMain.LogErrors = True
                 If Mid(UCase(CommandLine), 1, 9) = "APPTITLE=" Then
 
-                    ' Only the five characters after APPTITLE= are checked, so any longer text
-                    ' starting with OMEGA also matches. Syrifen is cleared because it defaults to
-                    ' True.
+                    ' Only as many characters after APPTITLE= as each name has are checked, so any
+                    ' longer text starting with OMEGA or SYRIFEN also matches. Syrifen is cleared
+                    ' because it defaults to True.
                     If Mid(UCase(CommandLine), 10, 5) = "OMEGA" Then
                         frmMain.OmegaSensor = True
                         frmMain.SyrifenSensor = False
                         frmMain.M300AppTitle = "Omega Sensors"
                     End If
 
-                    If Mid(UCase(CommandLine), 10, 5) = "SYRIFEN" Then
+                    If Mid(UCase(CommandLine), 10, 7) = "SYRIFEN" Then
                         frmMain.SyrifenSensor = True
                         frmMain.M300AppTitle = "SyrifenSonic Software"
                     End If

@@ -21,4 +21,14 @@ Public Class StartupTests
         Assert.Equal("Omega Sensors", frmMain.M300AppTitle)
     End Sub
 
+    <Fact>
+    Public Sub SyrifenTitleAndDefaults()
+        RunProgram("APPTITLE=syrifen", "CLOSEWHENDONE")
+        Assert.Equal("SyrifenSonic Software", frmMain.M300AppTitle)
+        Assert.True(frmMain.SyrifenSensor)
+        Assert.False(frmMain.OmegaSensor)
+        Assert.False(frmMain.FactoryVersion)
+        Assert.False(frmMain.LogErrors)
+    End Sub
+
 End Class
